@@ -17,7 +17,12 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.ClipBoardDemo.ClipboardObject
+            ' The first command-line argument, where given, names the form to open.
+            If Me.CommandLineArgs.Count > 0 Then
+                Me.MainForm = CType(CallByName(My.Forms, Me.CommandLineArgs(0), CallType.Get), Form)
+            Else
+                Me.MainForm = Global.ClipBoardDemo.ClipboardDemo
+            End If
         End Sub
     End Class
 End Namespace

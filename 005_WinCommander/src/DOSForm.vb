@@ -1,0 +1,3 @@
+Public Class DOSForm
+
+End Class

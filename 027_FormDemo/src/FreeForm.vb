@@ -1,0 +1,3 @@
+Public Class FreeForm
+
+End Class

@@ -1,0 +1,3 @@
+Public Class SubForm
+
+End Class
