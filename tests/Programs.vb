@@ -1,0 +1,33 @@
+''' <summary>
+''' Runs a part by the README's start command, in a working folder of the test's own, and gives
+''' back what it printed.
+''' </summary>
+Public Module Programs
+    Public ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+
+    Public Function NewFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "vbparts-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    ''' <summary>Feeds input, then waits; a program still running after that is killed.</summary>
+    Public Function Start(ByVal part As String, ByVal folder As String, Optional ByVal args As String = "",
+                          Optional ByVal input As String = vbLf, Optional ByVal seconds As Integer = 30) As String
+        Dim info As New ProcessStartInfo("sh", """" & Path.Combine(Root, "start") & """ " & part & " " & args)
+        info.WorkingDirectory = folder
+        info.UseShellExecute = False
+        info.RedirectStandardInput = True
+        info.RedirectStandardOutput = True
+        info.RedirectStandardError = True
+        Using p As Process = Process.Start(info)
+            Dim output = p.StandardOutput.ReadToEndAsync()
+            Dim errors = p.StandardError.ReadToEndAsync()
+            p.StandardInput.Write(input)
+            p.StandardInput.Flush()
+            If Not p.WaitForExit(seconds * 1000) Then p.Kill()
+            p.WaitForExit()
+            Return output.Result & errors.Result
+        End Using
+    End Function
+End Module
