@@ -30,4 +30,15 @@ Public Module Programs
             Return output.Result & errors.Result
         End Using
     End Function
+
+    ''' <summary>Runs action in folder, where the forms' own relative paths lead.</summary>
+    Public Sub InFolder(ByVal folder As String, ByVal action As Action)
+        Dim before As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = folder
+        Try
+            action()
+        Finally
+            Environment.CurrentDirectory = before
+        End Try
+    End Sub
 End Module

@@ -12,7 +12,7 @@ Public Class ImageListDemo
             Dim local As String
             For Each local In IO.Directory.GetFiles _
         (dirName, "*.*")
-                Dim i As Integer = local.LastIndexOf("\")
+                Dim i As Integer = local.LastIndexOf(IO.Path.DirectorySeparatorChar)
                 If local.IndexOf(".gif") > 0 Or local.IndexOf(".jpg") > 0 Then
                     Dim newImage As System.Drawing.Image
                     newImage = System.Drawing.Image.FromFile(local)
