@@ -215,7 +215,7 @@ Public Class MainForm
                         item = .SelectedItems(id)
                         ' Marking is shown only by colour and font: red bold is marked and black
                         ' normal is not. Insert toggles each selected row.
-                        If item.ForeColor = Color.Black Then
+                        If item.ForeColor <> Color.Red Then
                             item.ForeColor = Color.Red
                             item.Font = New Font(Me.Font, FontStyle.Bold)
                         Else
@@ -436,12 +436,12 @@ Public Class MainForm
     End Sub
 
     '-----View------
-    Private Sub mnView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnView.Click
+    Private Sub mnView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnView.Click, btnView.Click
         Process.Start("notepad", ActiveView.FocusedItem.Tag)
     End Sub
 
     '------Edit-----
-    Private Sub mnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnEdit.Click
+    Private Sub mnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnEdit.Click, btnEdit.Click
         Process.Start(ActiveView.FocusedItem.Tag)
     End Sub
 
@@ -587,7 +587,7 @@ Public Class MainForm
                 ' suggests "report.zip" there.
                 Dim DestFolder As String = LeftView.Tag
                 If ActiveView Is LeftView Then DestFolder = RightView.Tag
-                Dim Dest As String = DestFolder + IO.Path.GetFileNameWithoutExtension(sourceFile)
+                Dim Dest As String = IO.Path.Combine(DestFolder, IO.Path.GetFileNameWithoutExtension(sourceFile))
                 Dest = InputBox("Zip File To", "Zip", Dest + ".zip")
 
                 If Dest <> "" Then
@@ -613,7 +613,7 @@ Public Class MainForm
                 If ActiveView Is LeftView Then DestFolder = RightView.Tag
 
                 ' The suggested name drops the last extension: "report.zip" becomes "report".
-                Dim Dest As String = DestFolder + IO.Path.GetFileNameWithoutExtension(sourceFile)
+                Dim Dest As String = IO.Path.Combine(DestFolder, IO.Path.GetFileNameWithoutExtension(sourceFile))
                 Dest = InputBox("UnZip File To", "UnZip", Dest)
 
                 If Dest <> "" Then
@@ -664,10 +664,10 @@ Public Class MainForm
 
         leftPath = ActiveView.Tag
         rightPath = LView.Tag
-        ' Both folders end in a backslash so names can be appended directly: "C:\Data" becomes
-        ' "C:\Data\", while a drive root "C:\" is left as is.
-        If leftPath <> "" AndAlso Not leftPath.EndsWith("\") Then leftPath &= "\"
-        If rightPath <> "" AndAlso Not rightPath.EndsWith("\") Then rightPath &= "\"
+        ' Both folders end in the platform's separator so names can be appended directly: "/data"
+        ' becomes "/data/", while a root "/" is left as is.
+        If leftPath <> "" AndAlso Not leftPath.EndsWith(IO.Path.DirectorySeparatorChar) Then leftPath &= IO.Path.DirectorySeparatorChar
+        If rightPath <> "" AndAlso Not rightPath.EndsWith(IO.Path.DirectorySeparatorChar) Then rightPath &= IO.Path.DirectorySeparatorChar
 
         Dim file As String = ""
         Dim fullFile As String = ""
@@ -714,7 +714,7 @@ Public Class MainForm
                             End If
                         Else
                             Dim dest As String = InputBox("Move to:", "Move", newFullFile)
-                            If dest <> "" Then My.Computer.FileSystem.RenameFile(fullFile, dest)
+                            If dest <> "" Then My.Computer.FileSystem.MoveFile(fullFile, dest)
                         End If
 
                     Case "Delete"
@@ -753,7 +753,7 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
+    Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click, mnCopy.Click
         FileAction("Copy")
     End Sub
 
@@ -761,11 +761,15 @@ Public Class MainForm
         FileAction("Move")
     End Sub
 
-    Private Sub btnNewFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewFolder.Click
+    Private Sub mnRename_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnRename.Click
+        FileAction("Rename")
+    End Sub
+
+    Private Sub btnNewFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewFolder.Click, mnNewFolder.Click
         FileAction("CreateFolder")
     End Sub
 
-    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click, mnDelete.Click
         FileAction("Delete")
     End Sub
 
