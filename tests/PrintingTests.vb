@@ -1,0 +1,93 @@
+Imports System.Reflection
+
+''' <summary>The printing parts against CUPS and its PDF queue (stubs/printer sets them up).</summary>
+Public Class PrintingTests
+    Private Shared ReadOnly Printed As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+
+    ''' <summary>The text of the PDF that the next print job writes.</summary>
+    Private Shared Function NextPrintout(ByVal print As Action) As String
+        Dim before = If(Directory.Exists(Printed), Directory.GetFiles(Printed), {})
+        print()
+        Dim until = Date.Now.AddSeconds(30)
+        Dim pdf As String = Nothing
+        While pdf Is Nothing AndAlso Date.Now < until
+            Threading.Thread.Sleep(200)
+            If Directory.Exists(Printed) Then pdf = Directory.GetFiles(Printed, "*.pdf").Except(before).FirstOrDefault()
+        End While
+        Assert.NotNull(pdf)
+        Threading.Thread.Sleep(500)
+        Dim text As New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using reader = Process.Start(text)
+            Return reader.StandardOutput.ReadToEnd()
+        End Using
+    End Function
+
+    <Fact> Sub ListPrinters_ListsThePdfQueue()
+        Using form As New ListPrinters.ListPrinter
+            form.Show()
+            form.btnList.PerformClick()
+            Assert.Contains("PDF" & vbNewLine, form.TextBox1.Text)
+        End Using
+    End Sub
+
+    <Fact> Sub PrinFormText_SetsUpPrintsAndPreviewsTheText()
+        Using form As New PrinFormText.PrinFormText
+            form.Show()
+            form.TextBox1.Text = "Dong thu nhat" & vbCrLf & "Dong thu hai"
+            Answering(Sub() form.btnPrintSetup.PerformClick(),
+                      Sub(dialog)
+                          AllControls(dialog).OfType(Of RadioButton)().Single(Function(r) r.Name = "radio_landscape").Checked = True
+                          Press(dialog, "OK")
+                      End Sub)
+
+            Dim text = NextPrintout(Sub() Answering(Sub() form.btnPrint.PerformClick(), Reply("OK")))
+            Assert.Contains("Dong thu nhat", text)
+            Assert.Contains("Dong thu hai", text)
+
+            Dim pages As Array = Nothing
+            Answering(Sub() form.btnPreview.PerformClick(),
+                      Sub(dialog)
+                          Dim preview = CType(dialog, PrintPreviewDialog).PrintPreviewControl
+                          preview.CreateControl()
+                          Application.DoEvents()
+                          pages = CType(preview.GetType().GetField("page_infos", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(preview), Array)
+                          Assert.True(preview.Document.DefaultPageSettings.Landscape)
+                          dialog.Close()
+                      End Sub)
+            Assert.Equal(1, pages.Length)
+        End Using
+    End Sub
+
+    <Fact> Sub ShowPageSettings_ListsTheSettingsOnOkOnly()
+        Using form As New ShowPageSettings.ShowPageSettings
+            form.Show()
+            form.TextBox1.Text = "before"
+            Answering(Sub() form.btnPage.PerformClick(), Reply("Cancel"))
+            Assert.Equal("before", form.TextBox1.Text)
+
+            Answering(Sub() form.btnPage.PerformClick(), Reply("OK"))
+            Dim lines = form.TextBox1.Lines
+            Assert.Equal({"Allow Margins: True", "Allow Orientation: True", "Allow Paper: True", "Allow Printer: True"}, lines.Take(4))
+            Assert.StartsWith("Minimum Margins: [Margins Left=0 Right=0 Top=0 Bottom=0]", lines(4))
+            Assert.Equal("Network: True", lines(5))
+            Assert.Contains("PDF", lines(6))
+        End Using
+    End Sub
+
+    <Fact> Sub ShowPrint_ListsTheSettingsOnOkOnly()
+        Using form As New ShowPrint.ShowPrint
+            form.Show()
+            form.TextBox1.Text = "before"
+            Answering(Sub() form.btnPrint.PerformClick(), Reply("Cancel"))
+            Assert.Equal("before", form.TextBox1.Text)
+
+            Answering(Sub() form.btnPrint.PerformClick(),
+                      Sub(dialog)
+                          AllControls(dialog).OfType(Of NumericUpDown)().Single().Value = 2
+                          Press(dialog, "OK")
+                      End Sub)
+            Assert.Equal({"Printer: PDF", "From Page: 0", "To Page: 0", "Print Range: 0", "Copies: 2", "Portrait",
+                          "Print to File: True", "Selection: False", "Some Pages: False", "Print to File: False", "Show Network: True"}, form.TextBox1.Lines)
+        End Using
+    End Sub
+End Class
