@@ -13,7 +13,7 @@ Public Module Programs
 
     ''' <summary>Feeds input, then waits; a program still running after that is killed.</summary>
     Public Function Start(ByVal part As String, ByVal folder As String, Optional ByVal args As String = "",
-                          Optional ByVal input As String = vbLf, Optional ByVal seconds As Integer = 30) As String
+                          Optional ByVal input As String = vbLf, Optional ByVal seconds As Integer = 30, Optional ByRef id As Integer = 0) As String
         Dim info As New ProcessStartInfo("sh", """" & Path.Combine(Root, "start") & """ " & part & " " & args)
         info.WorkingDirectory = folder
         info.UseShellExecute = False
@@ -21,6 +21,7 @@ Public Module Programs
         info.RedirectStandardOutput = True
         info.RedirectStandardError = True
         Using p As Process = Process.Start(info)
+            id = p.Id
             Dim output = p.StandardOutput.ReadToEndAsync()
             Dim errors = p.StandardError.ReadToEndAsync()
             p.StandardInput.Write(input)
