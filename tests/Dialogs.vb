@@ -12,17 +12,27 @@ Public Module Dialogs
         Dim seen As New HashSet(Of Form)
         Dim unexpected As String = Nothing
         Dim timer As New Timer With {.Interval = 100}
+        Dim deadline As Date = Date.Now.AddSeconds(30)
         AddHandler timer.Tick,
             Sub()
+                If Date.Now > deadline Then
+                    ' A dialog left open fails the test instead of hanging it.
+                    For Each stuck In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+                        unexpected = stuck.Text & " still open"
+                        stuck.DialogResult = DialogResult.Cancel
+                    Next
+                End If
                 Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f))
                 If dialog Is Nothing Then Return
                 seen.Add(dialog)
-                If pending.Count = 0 Then
-                    unexpected = dialog.Text & ": " & MessageText(dialog)
-                    dialog.DialogResult = DialogResult.Cancel
-                Else
+                Try
+                    If pending.Count = 0 Then Throw New InvalidOperationException("no answer left")
                     pending.Dequeue()(dialog)
-                End If
+                Catch ex As Exception
+                    ' Cancelled, so that the action comes back and the test fails instead of hanging.
+                    unexpected = dialog.Text & ": " & MessageText(dialog) & " (" & ex.Message & ")"
+                    dialog.DialogResult = DialogResult.Cancel
+                End Try
             End Sub
         timer.Start()
         Try
@@ -51,8 +61,10 @@ Public Module Dialogs
         Return If(field Is Nothing, "", CStr(field.GetValue(dialog)))
     End Function
 
+    ''' <summary>Clicks a button once the timer's turn is over, so that a dialog it opens is answered too.</summary>
     Public Sub Press(ByVal dialog As Form, ByVal button As String)
-        AllControls(dialog).OfType(Of Button)().First(Function(b) b.Visible AndAlso b.Text.Replace("&", "") = button).PerformClick()
+        Dim target = AllControls(dialog).OfType(Of Button)().First(Function(b) b.Visible AndAlso b.Text.Replace("&", "") = button)
+        dialog.BeginInvoke(New Action(AddressOf target.PerformClick))
     End Sub
 
     ''' <summary>Presses a button of a message box, noting its text in said.</summary>

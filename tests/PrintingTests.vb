@@ -2,7 +2,8 @@ Imports System.Reflection
 
 ''' <summary>The printing parts against CUPS and its PDF queue (stubs/printer sets them up).</summary>
 Public Class PrintingTests
-    Private Shared ReadOnly Printed As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+    ''' <summary>cups-pdf writes into ~/PDF of the user's own home, as /etc/passwd gives it.</summary>
+    Private Shared ReadOnly Printed As String = Path.Combine(File.ReadLines("/etc/passwd").Select(Function(l) l.Split(":"c)).First(Function(f) f(0) = Environment.UserName)(5), "PDF")
 
     ''' <summary>The text of the PDF that the next print job writes.</summary>
     Private Shared Function NextPrintout(ByVal print As Action) As String
