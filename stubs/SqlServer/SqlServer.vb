@@ -58,16 +58,14 @@ Public Module SqlServer
                         Case &H10 ' LOGIN7
                             database = Login(message, catalog, reply)
                         Case &H1 ' SQL batch
-                            Answer(reply, catalog, database, Encoding.Unicode.GetString(message, HeadersLength(message), message.Length - HeadersLength(message)), New Dictionary(Of String, Object), False)
+                            Answer(reply, False, Function() catalog.Query(database, Encoding.Unicode.GetString(message, HeadersLength(message), message.Length - HeadersLength(message)), New Dictionary(Of String, Object)))
                         Case &H3 ' RPC
-                            Dim sql As String = Nothing
-                            Try
-                                Dim parameters = ReadRpc(message, sql)
-                                Answer(reply, catalog, database, sql, parameters, True)
-                            Catch ex As SqlError
-                                reply.Error(ex.Number, 16, ex.Message)
-                                reply.Done(&HFE, 2, 0)
-                            End Try
+                            Answer(reply, True,
+                                   Function()
+                                       Dim sql As String = Nothing
+                                       Dim parameters = ReadRpc(message, sql)
+                                       Return catalog.Query(database, sql, parameters)
+                                   End Function)
                         Case &H6 ' attention
                             reply.Done(&HFD, &H20, 0)
                     End Select
@@ -222,10 +220,10 @@ Public Module SqlServer
     End Function
 
     ''' <summary>Runs the query and writes its rows, or the error it raised.</summary>
-    Private Sub Answer(ByVal reply As Tokens, ByVal catalog As Catalog, ByVal database As String, ByVal sql As String, ByVal parameters As Dictionary(Of String, Object), ByVal rpc As Boolean)
+    Private Sub Answer(ByVal reply As Tokens, ByVal rpc As Boolean, ByVal query As Func(Of DataTable))
         Dim table As DataTable
         Try
-            table = catalog.Query(database, sql, parameters)
+            table = query()
         Catch ex As SqlError
             reply.Error(ex.Number, 16, ex.Message)
             reply.Done(If(rpc, &HFE, &HFD), 2, 0)
