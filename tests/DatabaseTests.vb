@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>Starts the SQL Server stand-in once for the database tests, unless one runs already.</summary>
 Public Class SqlServerFixture
     Public Sub New()
@@ -45,7 +43,7 @@ Public Class DatabaseTests
             Assert.Equal(CStr(New Date(2006, 5, 3)), form.ListView1.Items(2).SubItems(1).Text)
 
             form.ListView1.Items(1).Selected = True
-            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.ListView1, {EventArgs.Empty})
+            Raise(form.ListView1, "OnDoubleClick", EventArgs.Empty)
             Dim browse = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text = "Database Northwind : Customers")
             Dim customers = CType(browse.Controls.OfType(Of DataGridView)().Single().DataSource, DataTable)
             Assert.Equal(New Object() {"HOASE", "MEKON", "PHUOC", "TANDA"}, Column(customers, "CustomerID"))

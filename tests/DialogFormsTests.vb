@@ -173,7 +173,7 @@ Public Class DialogFormsTests
                     Answering(Sub() form.Button3.PerformClick(), Reply("OK", said))
 
                     form.ListView1.Items(0).Focused = True
-                    Answering(Sub() form.ListView1.GetType().GetMethod("OnItemActivate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.ListView1, {EventArgs.Empty}), Reply("OK", said))
+                    Answering(Sub() Raise(form.ListView1, "OnItemActivate", EventArgs.Empty), Reply("OK", said))
 
                     form.Button2.PerformClick()
                     Assert.Equal({"Archive", "System", "Normal"}, form.ListView1.Groups.Cast(Of ListViewGroup)().Select(Function(g) g.Header))
@@ -199,16 +199,12 @@ Public Class DialogFormsTests
     <Fact> Sub LaunchProgram_StartsTheChosenFileOrShowsTheError()
         Dim folder = NewFolder()
         Dim program = Path.Combine(folder, "program.sh")
-        IO.File.WriteAllText(program, "#!/bin/sh" & vbLf & "touch """ & Path.Combine(folder, "ran") & """" & vbLf)
-        Process.Start("chmod", "+x """ & program & """").WaitForExit()
+        WriteScript(program, "touch """ & Path.Combine(folder, "ran") & """")
         Dim said As New List(Of String)
         Using form As New LaunchProgram.LaunchProgram
             form.Show()
             Answering(Sub() form.btnRun.PerformClick(), ChooseFile(program))
-            Dim until = Date.Now.AddSeconds(10)
-            While Not IO.File.Exists(Path.Combine(folder, "ran")) AndAlso Date.Now < until
-                Threading.Thread.Sleep(100)
-            End While
+            WaitUntil(Function() IO.File.Exists(Path.Combine(folder, "ran")))
             Assert.True(IO.File.Exists(Path.Combine(folder, "ran")))
 
             Dim plain = Path.Combine(folder, "plain")
@@ -245,11 +241,7 @@ Public Class DialogFormsTests
                     form.Show()
                     form.btnTracing.PerformClick()
                     IO.File.AppendAllText(file, "2")
-                    Dim until = Date.Now.AddSeconds(10)
-                    While Not form.TextBox1.Text.Contains("watched.txt") AndAlso Date.Now < until
-                        Application.DoEvents()
-                        Threading.Thread.Sleep(50)
-                    End While
+                    WaitUntil(Function() form.TextBox1.Text.Contains("watched.txt"))
                     Assert.Matches("watched\.txt " & CInt(WatcherChangeTypes.Changed) & " ", form.TextBox1.Text)
 
                     form.tnStop.PerformClick()

@@ -38,11 +38,7 @@ Public Module Dialogs
         Try
             action()
             ' Lets a dialog that the action left to the message loop come up and be answered.
-            Dim until As Date = Date.Now.AddSeconds(If(pending.Count > 0, 10, 0.3))
-            While Date.Now < until AndAlso (pending.Count > 0 OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Modal AndAlso f.Visible))
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            End While
+            WaitUntil(Function() pending.Count = 0 AndAlso Not Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Modal AndAlso f.Visible), If(pending.Count > 0, 10, 0.3))
         Finally
             timer.Dispose()
         End Try
@@ -107,7 +103,7 @@ Public Module Dialogs
         Return Sub(dialog)
                    Dim colorOf = Function(c As Control) CType(c.GetType().GetProperty("InternalColor", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(c), Color)
                    Dim cell = AllControls(dialog).Where(Function(c) c.GetType().Name = "SmallColorControl" AndAlso colorOf(c).A = 255).ElementAt(index)
-                   cell.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cell, {EventArgs.Empty})
+                   Raise(cell, "OnClick", EventArgs.Empty)
                    chosen.Add(colorOf(cell))
                    Press(dialog, "OK")
                End Sub

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>009, 010, 046 and 047: the tray, a browser, and the members that Mono lacks.</summary>
 Public Class HostTests
 
@@ -9,7 +7,7 @@ Public Class HostTests
             form.Show()
             Assert.True(form.NotifyIcon1.Visible)
             Assert.NotNull(form.NotifyIcon1.Icon)
-            Answering(Sub() form.NotifyIcon1.GetType().GetMethod("OnMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.NotifyIcon1, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)}), Reply("OK", said))
+            Answering(Sub() Raise(form.NotifyIcon1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)), Reply("OK", said))
             Answering(Sub() form.GoToolStripMenuItem.PerformClick(), Reply("OK", said))
         End Using
         Assert.Equal({"Bạn cần gì?", "Alo, Alo ..."}, said)
@@ -17,22 +15,16 @@ Public Class HostTests
 
     <Fact> Sub CompanyInfo_AsksTheBrowserStandInForTheAddressOrShowsTheError()
         Dim folder = NewFolder()
-        File.WriteAllText(Path.Combine(folder, "x-www-browser"), "#!/bin/sh" & vbLf & "echo ""$*"" > """ & Path.Combine(folder, "asked") & """" & vbLf)
-        Process.Start("chmod", "+x """ & Path.Combine(folder, "x-www-browser") & """").WaitForExit()
+        WriteScript(Path.Combine(folder, "x-www-browser"), "echo ""$*"" > """ & Path.Combine(folder, "asked") & """")
         Dim searchPath = Environment.GetEnvironmentVariable("PATH")
         Dim said As New List(Of String)
         Using form As New CompanyInfo.CompanyInfo
             form.Show()
-            Dim click = Sub() form.linkAbout.GetType().GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.linkAbout, {New LinkLabelLinkClickedEventArgs(form.linkAbout.Links(0))})
+            Dim click = Sub() Raise(form.linkAbout, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(form.linkAbout.Links(0)))
             Try
                 Environment.SetEnvironmentVariable("PATH", Path.Combine(Root, "stubs") & ":" & folder & ":" & searchPath)
                 click()
-                Dim until = Date.Now.AddSeconds(10)
-                While Not File.Exists(Path.Combine(folder, "asked")) AndAlso Date.Now < until
-                    Threading.Thread.Sleep(100)
-                End While
-                Threading.Thread.Sleep(200)
-                Assert.Equal("www.company.example", File.ReadAllText(Path.Combine(folder, "asked")).Trim())
+                Assert.Equal("www.company.example", WaitForFile(Path.Combine(folder, "asked")))
 
                 Environment.SetEnvironmentVariable("PATH", folder & ":/usr/bin:/bin")
                 Answering(click, Reply("OK", said))

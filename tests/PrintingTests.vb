@@ -9,12 +9,11 @@ Public Class PrintingTests
     Private Shared Function NextPrintout(ByVal print As Action) As String
         Dim before = If(Directory.Exists(Printed), Directory.GetFiles(Printed), {})
         print()
-        Dim until = Date.Now.AddSeconds(30)
         Dim pdf As String = Nothing
-        While pdf Is Nothing AndAlso Date.Now < until
-            Threading.Thread.Sleep(200)
-            If Directory.Exists(Printed) Then pdf = Directory.GetFiles(Printed, "*.pdf").Except(before).FirstOrDefault()
-        End While
+        WaitUntil(Function()
+                      If Directory.Exists(Printed) Then pdf = Directory.GetFiles(Printed, "*.pdf").Except(before).FirstOrDefault()
+                      Return pdf IsNot Nothing
+                  End Function, 30)
         Assert.NotNull(pdf)
         Threading.Thread.Sleep(500)
         Dim text As New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}

@@ -32,6 +32,33 @@ Public Module Programs
         End Using
     End Function
 
+    ''' <summary>Writes an executable shell script.</summary>
+    Public Sub WriteScript(ByVal file As String, ByVal body As String)
+        IO.File.WriteAllText(file, "#!/bin/sh" & vbLf & body & vbLf)
+        Process.Start("chmod", "+x """ & file & """").WaitForExit()
+    End Sub
+
+    ''' <summary>Lets the message loop run until condition holds or the seconds have passed.</summary>
+    Public Sub WaitUntil(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 10)
+        Dim until = Date.Now.AddSeconds(seconds)
+        While Not condition() AndAlso Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    ''' <summary>What a program writes into file, once it has written it.</summary>
+    Public Function WaitForFile(ByVal file As String) As String
+        WaitUntil(Function() IO.File.Exists(file))
+        Threading.Thread.Sleep(100)
+        Return IO.File.ReadAllText(file).Trim()
+    End Function
+
+    ''' <summary>Raises an event through the object's own protected On... method, as the system does.</summary>
+    Public Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {e})
+    End Sub
+
     ''' <summary>Runs action in folder, where the forms' own relative paths lead.</summary>
     Public Sub InFolder(ByVal folder As String, ByVal action As Action)
         Dim before As String = Environment.CurrentDirectory

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports WinCommander
 
 ''' <summary>005 WinCommander through its real MainForm, in a folder tree of the test's own.</summary>
@@ -23,8 +22,7 @@ Public Class WinCommanderTests
         File.WriteAllText(Path.Combine(RightFolder, "gamma.dat"), "gamma")
         ' The stand-ins hand on to xedit and xcalc; these note how they were called instead.
         For Each program In {"xedit", "xcalc"}
-            File.WriteAllText(Path.Combine(Programs, program), "#!/bin/sh" & vbLf & "echo ""$*"" > """ & Path.Combine(Programs, program & ".called") & """" & vbLf)
-            Process.Start("chmod", "+x """ & Path.Combine(Programs, program) & """").WaitForExit()
+            WriteScript(Path.Combine(Programs, program), "echo ""$*"" > """ & Path.Combine(Programs, program & ".called") & """")
         Next
         Environment.SetEnvironmentVariable("PATH", Path.Combine(Root, "stubs") & ":" & Programs & ":" & Environment.GetEnvironmentVariable("PATH"))
 
@@ -58,24 +56,10 @@ Public Class WinCommanderTests
         Next
     End Sub
 
-    Private Shared Sub Raise(ByVal view As ListView, ByVal method As String, ByVal e As EventArgs)
-        view.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(view, {e})
-    End Sub
-
     Private Sub Activate(ByVal view As ListView, ByVal text As String)
         SelectRows(view, text)
         Raise(view, "OnItemActivate", EventArgs.Empty)
     End Sub
-
-    Private Function WaitFor(ByVal file As String) As String
-        Dim until = Date.Now.AddSeconds(10)
-        While Not IO.File.Exists(file) AndAlso Date.Now < until
-            Application.DoEvents()
-            Threading.Thread.Sleep(50)
-        End While
-        Threading.Thread.Sleep(100)
-        Return IO.File.ReadAllText(file).Trim()
-    End Function
 
     <Fact> Sub ListsTheFirstReadyDriveAndNavigates()
         Dim drive = My.Computer.FileSystem.Drives.First(Function(d) d.IsReady)
@@ -225,10 +209,7 @@ Public Class WinCommanderTests
         SelectRows(Commander.LeftView, "alpha.txt")
         Commander.mnTree.PerformClick()
         Dim tree = Application.OpenForms.OfType(Of TreeForm)().Single()
-        Dim until = Date.Now.AddSeconds(10)
-        While tree.tv.Nodes(0).Nodes.Count = 0 AndAlso Date.Now < until
-            Application.DoEvents()
-        End While
+        WaitUntil(Function() tree.tv.Nodes(0).Nodes.Count > 0)
         Assert.Equal(LeftFolder, tree.tv.Nodes(0).Text)
         Dim docs = tree.tv.Nodes(0).Nodes.Cast(Of TreeNode)().Single()
         Assert.Equal({"docs", "deeper"}, {docs.Text, docs.Nodes(0).Text})
@@ -241,7 +222,7 @@ Public Class WinCommanderTests
 
     <Fact> Sub ShowsATypedCommandsOutput()
         Commander.txtCommand.Text = "echo typed; echo oops >&2"
-        Commander.txtCommand.GetType().GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Commander.txtCommand, {New KeyEventArgs(Keys.Enter)})
+        Raise(Commander.txtCommand, "OnKeyUp", New KeyEventArgs(Keys.Enter))
         Dim result = Application.OpenForms.OfType(Of DOSForm)().Single()
         Assert.Equal("typed" & vbLf & "oops" & vbLf, result.txtResult.Text)
         result.Close()
@@ -249,25 +230,24 @@ Public Class WinCommanderTests
 
     <Fact> Sub StartsTheProgramsItNames()
         Commander.tsNotePad.PerformClick()
-        Assert.Equal("", WaitFor(Path.Combine(Programs, "xedit.called")))
+        Assert.Equal("", WaitForFile(Path.Combine(Programs, "xedit.called")))
         Commander.tsCalc.PerformClick()
-        Assert.Equal("", WaitFor(Path.Combine(Programs, "xcalc.called")))
+        Assert.Equal("", WaitForFile(Path.Combine(Programs, "xcalc.called")))
 
         File.Delete(Path.Combine(Programs, "xedit.called"))
         SelectRows(Commander.LeftView, "alpha.txt")
         Commander.btnView.PerformClick()
-        Assert.Equal(Path.Combine(LeftFolder, "alpha.txt"), WaitFor(Path.Combine(Programs, "xedit.called")))
+        Assert.Equal(Path.Combine(LeftFolder, "alpha.txt"), WaitForFile(Path.Combine(Programs, "xedit.called")))
 
         Dim program = Path.Combine(LeftFolder, "run.sh")
-        File.WriteAllText(program, "#!/bin/sh" & vbLf & "echo $0 > """ & program & ".ran""" & vbLf)
-        Process.Start("chmod", "+x """ & program & """").WaitForExit()
+        WriteScript(program, "echo $0 > """ & program & ".ran""")
         Commander.LoadFolderAndFiles(LeftFolder, Commander.LeftView)
         SelectRows(Commander.LeftView, "run.sh")
         Commander.btnEdit.PerformClick()
-        Assert.Equal(program, WaitFor(program & ".ran"))
+        Assert.Equal(program, WaitForFile(program & ".ran"))
         File.Delete(program & ".ran")
         Activate(Commander.LeftView, "run.sh")
-        Assert.Equal(program, WaitFor(program & ".ran"))
+        Assert.Equal(program, WaitForFile(program & ".ran"))
 
         Dim said As New List(Of String)
         Answering(Sub() Commander.mnAbout.PerformClick(), Reply("OK", said))

@@ -3,11 +3,6 @@ Imports System.Reflection
 ''' <summary>Every window of 011, 012, 027 and 037, and the resources of 039.</summary>
 Public Class WindowTests
 
-    ''' <summary>Raises a form's own Click, as a click on its surface does.</summary>
-    Private Shared Sub ClickOn(ByVal form As Form)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>How many pixels of the form, rendered to a bitmap, differ from a blank window.</summary>
     Private Shared Function PaintedPixels(ByVal form As Form) As Integer
         form.Show()
@@ -47,7 +42,7 @@ Public Class WindowTests
                     Assert.Equal("3", form.lvData.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "win.ini").SubItems(1).Text)
                     Assert.Equal("Files: 2", form.Label1.Text)
 
-                    ClickOn(form)
+                    Raise(form, "OnClick", EventArgs.Empty)
                     Assert.Equal("Enter được nhấn", form.Label1.Text)
                 End Using
             End Sub)
@@ -58,16 +53,9 @@ Public Class WindowTests
         Using form As New SendKeysDemo.SendKeysDemo
             form.Show()
             form.Activate()
-            Dim until = Date.Now.AddSeconds(10)
-            While System.Windows.Forms.Form.ActiveForm IsNot form AndAlso Date.Now < until
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            End While
-            ClickOn(form)
-            While form.TextBox1.Text.Length < 8 AndAlso Date.Now < until
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            End While
+            WaitUntil(Function() System.Windows.Forms.Form.ActiveForm Is form)
+            Raise(form, "OnClick", EventArgs.Empty)
+            WaitUntil(Function() form.TextBox1.Text.Length >= 8)
             Assert.Equal("7*20=140", form.TextBox1.Text)
 
             Answering(Sub() form.Button1.PerformClick(), Reply("OK", said))
@@ -116,7 +104,7 @@ Public Class WindowTests
             form.DynamicFormToolStripMenuItem.PerformClick()
             Dim dynamic = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Name = "DynamicForm")
             Assert.Equal("Form tự sản xuất", dynamic.Text)
-            Answering(Sub() ClickOn(dynamic), Reply("OK", said))
+            Answering(Sub() Raise(dynamic, "OnClick", EventArgs.Empty), Reply("OK", said))
             dynamic.Close()
             Answering(Sub() form.Close(), Reply("Yes"), Reply("OK"))
         End Using
