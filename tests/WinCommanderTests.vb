@@ -87,18 +87,10 @@ Public Class WinCommanderTests
         File.WriteAllText(Path.Combine(LeftFolder, "zeta.a"), "")
         Commander.mnLeftExt.PerformClick()
         Assert.Equal({"[..]", "docs", "zeta.a", "beta.log", "alpha.txt"}, Names(Commander.LeftView))
-        Commander.mnLeftSize.PerformClick()
-        Assert.Equal("beta.log", Names(Commander.LeftView).Last())
         Commander.mnLeftName.PerformClick()
         Assert.Equal({"[..]", "docs", "alpha.txt", "beta.log", "zeta.a"}, Names(Commander.LeftView))
         Raise(Commander.LeftView, "OnColumnClick", New ColumnClickEventArgs(1))
         Assert.Equal("zeta.a", Names(Commander.LeftView)(2))
-        Threading.Thread.Sleep(1100)
-        File.WriteAllText(Path.Combine(LeftFolder, "later.txt"), "")
-        Commander.mnLeftTime.PerformClick()
-        Assert.Equal("later.txt", Names(Commander.LeftView).Last())
-        Commander.mnLeftUnsort.PerformClick()
-        Assert.Equal(6, Commander.LeftView.Items.Count)
         Commander.mnRightExt.PerformClick()
         Assert.Equal({"[..]", "gamma.dat", "alpha.txt"}, Names(Commander.RightView))
 
@@ -108,6 +100,31 @@ Public Class WinCommanderTests
         Commander.mnLeftFull.PerformClick()
         Commander.mnRightFull.PerformClick()
         Assert.Equal({View.Details, View.Details}, {Commander.LeftView.View, Commander.RightView.View})
+    End Sub
+
+    <Fact> Sub SortsSizesAndTimesAsValuesAndUnsortsToTheListing()
+        Dim folder = NewFolder()
+        Directory.CreateDirectory(Path.Combine(folder, "sub"))
+        Dim sizes = {150, 0, 12, 2, 5}
+        Dim years = {2018, 2025, 2019, 2021, 2024}
+        For i = 0 To 4
+            Dim file = Path.Combine(folder, "f" & i)
+            IO.File.WriteAllBytes(file, New Byte(sizes(i) * 1000 + 10) {})
+            IO.File.SetLastWriteTime(file, New Date(years(i), (i * 5) Mod 12 + 1, 10 - i))
+        Next
+        Commander.LoadFolderAndFiles(folder, Commander.LeftView)
+        Dim column = Function(index As Integer) Commander.LeftView.Items.Cast(Of ListViewItem)().Skip(1).Select(Function(i) i.SubItems(index).Text).ToArray()
+
+        Commander.mnLeftSize.PerformClick()
+        Assert.Equal({"", "0", "2", "5", "12", "150"}, column(2))
+        Commander.mnLeftTime.PerformClick()
+        Assert.Equal({"sub", "f0", "f2", "f3", "f4", "f1"}, column(0))
+        Dim listed = Directory.GetFiles(folder).Select(Function(f) Path.GetFileName(f))
+        For Each sort In {Commander.mnLeftSize, Commander.mnLeftTime, Commander.mnLeftName}
+            sort.PerformClick()
+            Commander.mnLeftUnsort.PerformClick()
+            Assert.Equal(listed, column(0).Skip(1))
+        Next
     End Sub
 
     <Fact> Sub TurnsPanesAndGridLinesOnAndOff()
@@ -144,9 +161,10 @@ Public Class WinCommanderTests
         Answering(Sub() Commander.mnFind.PerformClick(), Type("*.txt"))
         Assert.Equal({"[..]", "alpha.txt"}, Names(Commander.LeftView))
 
+        File.WriteAllText(Path.Combine(LeftFolder, "gamma"), "")
         Commander.mnCompare.PerformClick()
         Dim marked = Function(view As ListView) view.Items.Cast(Of ListViewItem)().Where(Function(i) i.ForeColor = Color.DarkRed).Select(Function(i) i.Text).ToArray()
-        Assert.Equal({"docs", "beta.log"}, marked(Commander.LeftView))
+        Assert.Equal({"docs", "beta.log", "gamma"}, marked(Commander.LeftView))
         Assert.Equal({"gamma.dat"}, marked(Commander.RightView))
     End Sub
 
@@ -161,21 +179,34 @@ Public Class WinCommanderTests
         Assert.Equal("gamma", File.ReadAllText(Path.Combine(LeftFolder, "gamma.dat")))
         Assert.False(File.Exists(Path.Combine(RightFolder, "gamma.dat")))
 
-        SelectRows(Commander.LeftView, "gamma.dat")
-        Answering(Sub() Commander.mnRename.PerformClick(), Type("delta.dat"))
-        Assert.Equal("gamma", File.ReadAllText(Path.Combine(LeftFolder, "delta.dat")))
-
         Dim said As New List(Of String)
-        SelectRows(Commander.LeftView, "delta.dat", "docs")
+        SelectRows(Commander.LeftView, "gamma.dat", "docs")
         Answering(Sub() Commander.mnDelete.PerformClick(), Reply("No", said), Reply("Yes", said))
-        Assert.False(File.Exists(Path.Combine(LeftFolder, "delta.dat")))
+        Assert.False(File.Exists(Path.Combine(LeftFolder, "gamma.dat")))
         Assert.True(Directory.Exists(Path.Combine(LeftFolder, "docs")))
-        Assert.Equal({"Delete Folder " & Path.Combine(LeftFolder, "docs") & "?", "Delete File " & Path.Combine(LeftFolder, "delta.dat") & "?"}, said)
+        Assert.Equal({"Delete Folder " & Path.Combine(LeftFolder, "docs") & "?", "Delete File " & Path.Combine(LeftFolder, "gamma.dat") & "?"}, said)
 
         SelectRows(Commander.LeftView, "alpha.txt")
         Answering(Sub() Commander.btnNewFolder.PerformClick(), Type("made"))
         Assert.True(Directory.Exists(Path.Combine(LeftFolder, "made")))
         Assert.Contains("made", Names(Commander.LeftView))
+    End Sub
+
+    <Fact> Sub RenamesOrMovesToTheGivenPathOrName()
+        SelectRows(Commander.LeftView, "docs")
+        Answering(Sub() Commander.mnRename.PerformClick(), Reply("OK"))
+        Assert.Equal("inner", File.ReadAllText(Path.Combine(RightFolder, "docs", "inner.txt")))
+        Assert.False(Directory.Exists(Path.Combine(LeftFolder, "docs")))
+
+        SelectRows(Commander.LeftView, "beta.log")
+        Answering(Sub() Commander.mnRename.PerformClick(), Type(Path.Combine(RightFolder, "beta.txt")))
+        Assert.Equal(2500, New FileInfo(Path.Combine(RightFolder, "beta.txt")).Length)
+        Assert.False(File.Exists(Path.Combine(LeftFolder, "beta.log")))
+
+        SelectRows(Commander.RightView, "alpha.txt")
+        Answering(Sub() Commander.mnRename.PerformClick(), Type("omega.txt"))
+        Assert.Equal("alpha", File.ReadAllText(Path.Combine(RightFolder, "omega.txt")))
+        Assert.Contains("omega.txt", Names(Commander.RightView))
     End Sub
 
     <Fact> Sub ReportsACopyOntoAnExistingFile()

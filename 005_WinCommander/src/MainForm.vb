@@ -40,8 +40,8 @@ Public Class MainForm
         ' Nạp dữ liệu Table
         ItemTable.Columns.Add("Name")
         ItemTable.Columns.Add("Ext")
-        ItemTable.Columns.Add("Size")
-        ItemTable.Columns.Add("Time")
+        ItemTable.Columns.Add("Size", GetType(Long))
+        ItemTable.Columns.Add("Time", GetType(Date))
         ItemTable.Columns.Add("FullPath")
 
         ' Nạp danh sách ổ đĩa
@@ -119,7 +119,7 @@ Public Class MainForm
             ' extension ".v2".
             row("Name") = IO.Path.GetFileNameWithoutExtension(file)
             row("Ext") = ext
-            row("Size") = ""
+            row("Size") = DBNull.Value
             row("Time") = time
             row("FullPath") = file
             ItemTable.Rows.Add(row)
@@ -132,6 +132,8 @@ Public Class MainForm
             ' that order. isUnsort (4) would select FullPath, so it is kept out. Reordering either
             ' the enum or the table columns changes every sort.
             ItemTable.DefaultView.Sort = ItemTable.Columns(sortBy).ColumnName
+        Else
+            ItemTable.DefaultView.Sort = ""
         End If
 
         For Each row As DataRowView In ItemTable.DefaultView
@@ -141,7 +143,7 @@ Public Class MainForm
             item.Tag = row("FullPath")
             item.ImageIndex = 0
             item.SubItems.Add(row("Ext"))
-            item.SubItems.Add(row("Size"))
+            item.SubItems.Add(row("Size").ToString())
             item.SubItems.Add(row("Time"))
             view.Items.Add(item)
 
@@ -173,6 +175,8 @@ Public Class MainForm
         ' Sắp xếp lại table nếu có
         If sortBy <> SortColumn.isUnsort Then
             ItemTable.DefaultView.Sort = ItemTable.Columns(sortBy).ColumnName
+        Else
+            ItemTable.DefaultView.Sort = ""
         End If
 
         For Each row As DataRowView In ItemTable.DefaultView
@@ -480,10 +484,10 @@ Public Class MainForm
         LoadFolderAndFiles(RightView.Tag, RightView, SortColumn.isName)
 
         Dim FindItem As ListViewItem
-        ' FindItemWithText matches the start of an item's text, so a name counts as present when
-        ' the other pane has any item beginning with it.
+        ' The search is not a prefix search, so a name counts as present only when the other
+        ' pane holds that whole name.
         For Each lItem As ListViewItem In LeftView.Items
-            FindItem = RightView.FindItemWithText(lItem.Text)
+            FindItem = RightView.FindItemWithText(lItem.Text, False, 0, False)
 
             If FindItem Is Nothing Then
                 lItem.ForeColor = Color.DarkRed
@@ -492,7 +496,7 @@ Public Class MainForm
         Next
 
         For Each rItem As ListViewItem In RightView.Items
-            FindItem = LeftView.FindItemWithText(rItem.Text)
+            FindItem = LeftView.FindItemWithText(rItem.Text, False, 0, False)
 
             If FindItem Is Nothing Then
                 rItem.ForeColor = Color.DarkRed
@@ -696,14 +700,15 @@ Public Class MainForm
                         End If
 
                     Case "Rename"
+                        ' A bare name renames within the pane's folder, and a full path moves to that path.
                         If isDirectory Then
                             Dim dest As String = InputBox("Enter new folder:", "Rename", rightPath + file)
                             If dest <> "" Then
-                                My.Computer.FileSystem.RenameDirectory(leftPath + file, dest)
+                                My.Computer.FileSystem.MoveDirectory(leftPath + file, IO.Path.Combine(leftPath, dest))
                             End If
                         Else
                             Dim dest As String = InputBox("Enter new name:", "Rename", fullFile)
-                            If dest <> "" Then My.Computer.FileSystem.RenameFile(fullFile, dest)
+                            If dest <> "" Then My.Computer.FileSystem.MoveFile(fullFile, IO.Path.Combine(leftPath, dest))
                         End If
 
                     Case "Move"
