@@ -150,6 +150,9 @@ Public Class WinCommanderTests
         Raise(Commander.LeftView, "OnKeyDown", New KeyEventArgs(Keys.Insert))
         Assert.Equal(Color.Black, Item(Commander.LeftView, "alpha.txt").ForeColor)
 
+        Commander.RightView.Items(1).Selected = True
+        Assert.Equal(1, Commander.RightView.SelectedItems.Count)
+
         Commander.mnSelectAll.PerformClick()
         Assert.All(Commander.LeftView.Items.Cast(Of ListViewItem)(), Sub(i) Assert.Equal(Color.Red, i.ForeColor))
         Commander.mnDeselectAll.PerformClick()
@@ -186,10 +189,13 @@ Public Class WinCommanderTests
         Assert.True(Directory.Exists(Path.Combine(LeftFolder, "docs")))
         Assert.Equal({"Delete Folder " & Path.Combine(LeftFolder, "docs") & "?", "Delete File " & Path.Combine(LeftFolder, "gamma.dat") & "?"}, said)
 
-        SelectRows(Commander.LeftView, "alpha.txt")
+        SelectRows(Commander.LeftView, "alpha.txt", "beta.log")
         Answering(Sub() Commander.btnNewFolder.PerformClick(), Type("made"))
         Assert.True(Directory.Exists(Path.Combine(LeftFolder, "made")))
         Assert.Contains("made", Names(Commander.LeftView))
+        Commander.LeftView.SelectedItems.Clear()
+        Answering(Sub() Commander.mnNewFolder.PerformClick(), Type("unselected"))
+        Assert.True(Directory.Exists(Path.Combine(LeftFolder, "unselected")))
     End Sub
 
     <Fact> Sub RenamesOrMovesToTheGivenPathOrName()
@@ -237,25 +243,30 @@ Public Class WinCommanderTests
 
     <Fact> Sub TreeWindowListsTheFoldersAndGoesToOne()
         Directory.CreateDirectory(Path.Combine(LeftFolder, "docs", "deeper"))
+        Process.Start("ln", "-s .. """ & Path.Combine(LeftFolder, "docs", "up") & """").WaitForExit()
         SelectRows(Commander.LeftView, "alpha.txt")
         Commander.mnTree.PerformClick()
         Dim tree = Application.OpenForms.OfType(Of TreeForm)().Single()
-        WaitUntil(Function() tree.tv.Nodes(0).Nodes.Count > 0)
+        WaitUntil(Function() tree.tv.Nodes.Count > 0)
         Assert.Equal(LeftFolder, tree.tv.Nodes(0).Text)
         Dim docs = tree.tv.Nodes(0).Nodes.Cast(Of TreeNode)().Single()
-        Assert.Equal({"docs", "deeper"}, {docs.Text, docs.Nodes(0).Text})
+        Dim below = docs.Nodes.Cast(Of TreeNode)().OrderBy(Function(n) n.Text).ToArray()
+        Assert.Equal({"docs", "deeper", "up"}, {docs.Text, below(0).Text, below(1).Text})
+        Assert.Equal(0, below(1).Nodes.Count)
 
-        tree.tv.SelectedNode = docs.Nodes(0)
+        tree.tv.SelectedNode = below(0)
         tree.tsGo.PerformClick()
         Assert.Equal(Path.Combine(LeftFolder, "docs", "deeper"), CStr(Commander.LeftView.Tag))
         tree.Close()
     End Sub
 
     <Fact> Sub ShowsATypedCommandsOutput()
-        Commander.txtCommand.Text = "echo typed; echo oops >&2"
+        ' More error text than a pipe holds; the timeout ends the command if it is left blocked.
+        Commander.txtCommand.Text = "echo typed; yes oops 2>/dev/null | timeout 20 head -c 100000 >&2"
         Raise(Commander.txtCommand, "OnKeyUp", New KeyEventArgs(Keys.Enter))
         Dim result = Application.OpenForms.OfType(Of DOSForm)().Single()
-        Assert.Equal("typed" & vbLf & "oops" & vbLf, result.txtResult.Text)
+        Assert.StartsWith("typed" & vbLf & "oops" & vbLf, result.txtResult.Text)
+        Assert.Equal(6 + 100000, result.txtResult.TextLength)
         result.Close()
     End Sub
 

@@ -83,14 +83,20 @@ Public Class MainForm
     'rootPath - Đường dẫn thư mục cần nạp
     'FilterMark - Chuỗi lọc (Các tập tin cần tìm)
     Public Sub LoadFolderAndFiles(ByVal rootPath As String, ByVal view As ListView, Optional ByVal sortBy As SortColumn = SortColumn.isName, Optional ByVal FilterMark As String = "*.*")
+        ' Tìm tất cả thư mục và tập tin
+        Dim dirs(), files() As String
+        ' Both lookups use FilterMark. A folder that may not be read is reported, and the pane
+        ' keeps the previous folder.
+        Try
+            dirs = IO.Directory.GetDirectories(rootPath, FilterMark)
+            files = IO.Directory.GetFiles(rootPath, FilterMark)
+        Catch ex As UnauthorizedAccessException
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
+
         ' Xóa bảng
         view.Items.Clear()
-
-        ' Tìm tất cả thư mục và tập tin
-        Dim dirs() As String = IO.Directory.GetDirectories(rootPath, FilterMark)
-        ' Both lookups use FilterMark. If either throws, the pane has already been emptied and
-        ' view.Tag still names the previous folder.
-        Dim files() As String = IO.Directory.GetFiles(rootPath, FilterMark)
 
         Dim FS As New FileSystemImageList
         view.SmallImageList = FS.SmallImageList
@@ -282,7 +288,7 @@ Public Class MainForm
         Dim item As ListViewItem = sender.FocusedItem
 
         ' Chép đường dẫn vào Status Bar
-        If item.Tag IsNot Nothing Then LabelStatusBar.Text = item.Tag
+        If item IsNot Nothing AndAlso item.Tag IsNot Nothing Then LabelStatusBar.Text = item.Tag
     End Sub
 
     Private Sub tscLeftDrive_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tscLeftDrive.SelectedIndexChanged
@@ -379,10 +385,11 @@ Public Class MainForm
 
                 ' Standard output replaces the previous result and standard error is appended
                 ' after it. The result window opens only when either produced text.
+                ' Standard error is read alongside, so that neither pipe fills while the other is read.
+                Dim errorText As Threading.Tasks.Task(Of String) = StandardError.ReadToEndAsync()
                 DOSForm.txtResult.Text = StandardOutput.ReadToEnd()
-                Dim errorText As String = StandardError.ReadToEnd()
 
-                DOSForm.txtResult.AppendText(errorText)
+                DOSForm.txtResult.AppendText(errorText.Result)
 
                 If DOSForm.txtResult.Text <> "" Then DOSForm.Show()
 
@@ -558,18 +565,24 @@ Public Class MainForm
         ' closed before the file so its final block reaches the file.
         Dim zip As New GZipStream(output, CompressionMode.Compress)
         ' The whole source file is read into memory before compressing.
-        Dim bytes As Byte() = My.Computer.FileSystem.ReadAllBytes(source)
-        zip.Write(bytes, 0, bytes.Length)
-        zip.Close()
-        output.Close()
+        Try
+            Dim bytes As Byte() = My.Computer.FileSystem.ReadAllBytes(source)
+            zip.Write(bytes, 0, bytes.Length)
+        Finally
+            zip.Close()
+            output.Close()
+        End Try
     End Sub
 
     Private Sub UnZipFile(ByVal source As String, ByVal Dest As String)
         Dim input As New IO.FileStream(source, IO.FileMode.Open)
         Dim zip As New GZipStream(input, CompressionMode.Decompress)
         Dim output As New IO.MemoryStream
-        zip.CopyTo(output)
-        input.Close()
+        Try
+            zip.CopyTo(output)
+        Finally
+            zip.Close()
+        End Try
 
         ' The decompressed content is held in memory in full. False means an existing file is
         ' overwritten rather than appended to.
@@ -680,7 +693,8 @@ Public Class MainForm
         ' Any exception ends the whole loop, so later selected items are not handled and neither
         ' pane is reloaded.
         Try
-            For Each item As ListViewItem In ActiveView.SelectedItems
+            ' New Folder asks once, whatever is selected, so it runs once on the [..] row.
+            For Each item As ListViewItem In If(action = "CreateFolder", {ActiveView.Items(0)}, ActiveView.SelectedItems)
                 Select Case item.ImageIndex
                     Case 0 'Folder
                         isDirectory = True
@@ -735,8 +749,6 @@ Public Class MainForm
                             End If
                         End If
 
-                    ' This case sits inside the per-item loop, so it prompts once for each
-                    ' selected row and not at all when nothing is selected.
                     Case "CreateFolder"
                         Dim folderName As String = InputBox("New Folder Name", "Create")
                         If folderName <> "" Then

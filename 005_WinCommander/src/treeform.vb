@@ -16,7 +16,8 @@ Public Class TreeForm
     Private Sub SearchNow()
         tv.Nodes.Clear()
         doSearch = New SearchFolderDelegate(AddressOf SearchFolder)
-        rootNode = tv.Nodes.Add(RootFolder)
+        ' The root joins the tree once the worker has scanned below it.
+        rootNode = New TreeNode(RootFolder)
 
         If Not SearchFolderWorker.IsBusy Then
             SearchFolderWorker.RunWorkerAsync()
@@ -25,16 +26,28 @@ Public Class TreeForm
 
     Dim doSearch As SearchFolderDelegate
     Private Sub SearchFolderWorker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles SearchFolderWorker.DoWork
-        ' BeginInvoke queues SearchFolder onto the UI thread, which owns the TreeView nodes, so
-        ' DoWork returns as soon as the call is queued.
-        ar = BeginInvoke(doSearch, rootNode, RootFolder)
+        ' The scan runs on the worker's thread, below a root that is not in the TreeView yet.
+        Dim node As TreeNode = rootNode
+        doSearch(node, RootFolder)
+        e.Result = node
+    End Sub
+
+    Private Sub SearchFolderWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles SearchFolderWorker.RunWorkerCompleted
+        tv.Nodes.Add(e.Result)
     End Sub
 
     Delegate Sub SearchFolderDelegate(ByVal node As TreeNode, ByVal path As String)
 
     Public Sub SearchFolder(ByVal node As TreeNode, ByVal path As String)
         Dim folders As String()
-        folders = System.IO.Directory.GetDirectories(path)
+        ' A folder that may not be read, or is gone by now, is left without subfolders.
+        Try
+            folders = System.IO.Directory.GetDirectories(path)
+        Catch ex As UnauthorizedAccessException
+            Return
+        Catch ex As System.IO.IOException
+            Return
+        End Try
 
         For Each subfolder As String In folders
             Dim name As String
@@ -50,10 +63,11 @@ Public Class TreeForm
 
             ' The title shows each subfolder as it is scanned, so it ends on the last folder
             ' found.
-            Me.Text = subfolder
+            BeginInvoke(New MethodInvoker(Sub() Me.Text = subfolder))
 
 
-            SearchFolder(newnode, subfolder)
+            ' A folder link is listed but not followed, since it may lead back up the tree.
+            If (New System.IO.DirectoryInfo(subfolder).Attributes And System.IO.FileAttributes.ReparsePoint) = 0 Then SearchFolder(newnode, subfolder)
         Next
     End Sub
 
