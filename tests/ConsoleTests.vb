@@ -89,12 +89,21 @@ Public Class ConsoleTests
             File.WriteAllText(Path.Combine(folder, top, "one.txt"), "")
             File.WriteAllText(Path.Combine(folder, top, "sub", "two.txt"), "")
         Next
+        Process.Start("ln", "-s .. """ & Path.Combine(folder, "given", "sub", "up") & """").WaitForExit()
 
         Dim lines = Start("016_part", folder, "given").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal({Path.Combine("given", "one.txt"), Path.Combine("given", "sub", "two.txt")}, lines)
 
         lines = Start("016_part", folder).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal({Path.Combine("C:\", "one.txt"), Path.Combine("C:\", "sub", "two.txt")}, lines)
+
+        Dim closed = Path.Combine(folder, "C:\", "closed")
+        Directory.CreateDirectory(closed)
+        Process.Start("chmod", "000 """ & closed & """").WaitForExit()
+        Dim output = Start("016_part", folder, user:="nobody")
+        Assert.Contains(Path.Combine("C:\", "sub", "two.txt"), output)
+        Assert.Contains("closed' is denied", output)
+        Assert.DoesNotContain("Unhandled", output)
     End Sub
 
     <Fact> Sub ShowRootFolder_ListsFilesThenFolders()
@@ -201,8 +210,12 @@ Public Class ConsoleTests
         Assert.DoesNotContain("Da xoa thu muc", output)
     End Sub
 
-    <Fact> Sub ProducerConsumer_Alternates()
-        AssertAlternates(Start("048_part", NewFolder(), seconds:=4))
+    <Fact> Sub ProducerConsumer_AlternatesUntilEnter()
+        AssertAlternates(Start("048_part", NewFolder(), input:="", seconds:=4))
+
+        Dim timer = Stopwatch.StartNew()
+        Start("048_part", NewFolder(), seconds:=30)
+        Assert.True(timer.Elapsed.TotalSeconds < 20)
     End Sub
 
     <Fact> Sub SyncLockDemo_Alternates()

@@ -59,29 +59,35 @@ Public Class DialogFormsTests
         Dim folder = NewFolder()
         Call New Bitmap(8, 8).Save(Path.Combine(folder, "cat.gif"), Imaging.ImageFormat.Gif)
         Call New Bitmap(8, 8).Save(Path.Combine(folder, "dog.jpg"), Imaging.ImageFormat.Jpeg)
+        Call New Bitmap(8, 8).Save(Path.Combine(folder, "OWL.GIF"), Imaging.ImageFormat.Gif)
         File.WriteAllText(Path.Combine(folder, "readme.txt"), "")
+        File.WriteAllText(Path.Combine(folder, "notes.jpg.txt"), "")
         Using form As New ImageListDemo.ImageListDemo
             form.Show()
             Answering(Sub() form.Button1.PerformClick(), Type(folder))
             Answering(Sub() form.Button1.PerformClick(), Reply("Cancel"))
 
-            Assert.Equal({"cat.gif", "dog.jpg"}, form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
-            Assert.Equal(2, form.ImageList1.Images.Count)
-            Assert.Equal({0, 1}, form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.ImageIndex).OrderBy(Function(i) i))
+            Assert.Equal({"OWL.GIF", "cat.gif", "dog.jpg"}, form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t, StringComparer.Ordinal))
+            Assert.Equal(3, form.ImageList1.Images.Count)
+            Assert.Equal({0, 1, 2}, form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.ImageIndex).OrderBy(Function(i) i))
         End Using
     End Sub
 
     <Fact> Sub FileLockDemo_ShowsLocksAndOverwritesTheFile()
         Dim folder = NewFolder()
         Dim file = Path.Combine(folder, "C:\Sach.txt")
-        IO.File.WriteAllText(file, "abcdefgh")
         InFolder(folder,
             Sub()
                 Using form As New FileLockDemo.FormLockDemo
                     form.Show()
+                    form.btnSelect.PerformClick()
+                    Assert.Contains("Sach.txt", form.txtStatus.Text)
+                    form.txtStatus.Clear()
                     form.btnLock.PerformClick()
                     Assert.NotEqual("", form.txtStatus.Text)
                     form.txtStatus.Clear()
+
+                    IO.File.WriteAllText(file, "abcdefgh")
 
                     form.btnSelect.PerformClick()
                     Assert.Equal("abcdefgh", form.txtContent.Text)
@@ -102,9 +108,9 @@ Public Class DialogFormsTests
         Dim file = Path.Combine(folder, "saved.txt")
         Using form As New SaveTextToFile.SaveTextToFile
             form.Show()
-            form.TextBox1.Text = "Xin chao" & vbCrLf & "ban"
+            form.TextBox1.Text = "Xin chào" & vbCrLf & "bạn"
             Answering(Sub() form.btnSave.PerformClick(), ChooseFile(file), Reply("OK", said))
-            Assert.Equal(Text.Encoding.ASCII.GetBytes("Xin chao" & vbCrLf & "ban"), IO.File.ReadAllBytes(file))
+            Assert.Equal("Xin chào" & vbCrLf & "bạn", IO.File.ReadAllText(file, Text.Encoding.UTF8))
             Assert.Equal("Noi dung da luu " & file, said.Last())
         End Using
     End Sub
@@ -176,6 +182,8 @@ Public Class DialogFormsTests
                     Answering(Sub() Raise(form.ListView1, "OnItemActivate", EventArgs.Empty), Reply("OK", said))
 
                     form.Button2.PerformClick()
+                    Dim win = form.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "win.ini")
+                    Assert.Equal({"win.ini", "5", "Normal"}, win.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(i) i.Text))
                     Assert.Equal({"Archive", "System", "Normal"}, form.ListView1.Groups.Cast(Of ListViewGroup)().Select(Function(g) g.Header))
                     Assert.Equal({"win.ini"}, form.ListView1.Groups(2).Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
                 End Using
@@ -241,6 +249,9 @@ Public Class DialogFormsTests
                     form.Show()
                     form.btnTracing.PerformClick()
                     IO.File.AppendAllText(file, "2")
+                    ' The change reaches the text box through the form's own thread, once its messages run.
+                    Threading.Thread.Sleep(1500)
+                    Assert.Equal("", form.TextBox1.Text)
                     WaitUntil(Function() form.TextBox1.Text.Contains("watched.txt"))
                     Assert.Matches("watched\.txt " & CInt(WatcherChangeTypes.Changed) & " ", form.TextBox1.Text)
 
@@ -263,7 +274,13 @@ Public Class DialogFormsTests
 
             Clipboard.SetText("{\rtf1\ansi {\b bold} words}", TextDataFormat.Rtf)
             form.PasteToolStripMenuItem.PerformClick()
-            Assert.Equal("bold words", form.RichTextBox1.Text.Trim())
+            Assert.Equal("plain wordsbold words", form.RichTextBox1.Text.Trim())
+
+            form.RichTextBox1.Text = "Hello world"
+            form.RichTextBox1.Select(5, 0)
+            Clipboard.SetText(" wide")
+            form.PasteToolStripMenuItem.PerformClick()
+            Assert.Equal("Hello wide world", form.RichTextBox1.Text)
         End Using
     End Sub
 

@@ -40,9 +40,22 @@ Public Class PrintingTests
                           Press(dialog, "OK")
                       End Sub)
 
-            Dim text = NextPrintout(Sub() Answering(Sub() form.btnPrint.PerformClick(), Reply("OK")))
+            Dim jobsOnPdf2 = Function()
+                                 Dim list As New ProcessStartInfo("lpstat", "-W completed -o PDF2") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+                                 Using lpstat = Process.Start(list)
+                                     Return Regex.Matches(lpstat.StandardOutput.ReadToEnd(), "^PDF2-", RegexOptions.Multiline).Count
+                                 End Using
+                             End Function
+            Dim before = jobsOnPdf2()
+            Dim text = NextPrintout(Sub() Answering(Sub() form.btnPrint.PerformClick(),
+                                                    Sub(dialog)
+                                                        AllControls(dialog).OfType(Of ComboBox)().Single(Function(c) c.Items.Contains("PDF2")).SelectedItem = "PDF2"
+                                                        Press(dialog, "OK")
+                                                    End Sub))
             Assert.Contains("Dong thu nhat", text)
             Assert.Contains("Dong thu hai", text)
+            WaitUntil(Function() jobsOnPdf2() > before)
+            Assert.Equal(before + 1, jobsOnPdf2())
 
             Dim pages As Array = Nothing
             Answering(Sub() form.btnPreview.PerformClick(),

@@ -133,6 +133,8 @@ Public Class WindowTests
             Assert.Equal("Chep va dan", form.RichTextBox2.Text)
 
             form.btnClear.PerformClick()
+            form.RichTextBox1.Text = ""
+            form.btnSetText.PerformClick()
             form.btnGetText.PerformClick()
             Assert.Equal("No Text Found", form.RichTextBox2.Text)
         End Using

@@ -27,5 +27,7 @@ Public Class GradientPen
         e.Graphics.DrawRectangle(gradient_pen, 0, 0, wid, hgt)
         e.Graphics.DrawLine(gradient_pen, 0, 0, wid, hgt)
         e.Graphics.DrawLine(gradient_pen, 0, hgt, wid, 0)
+        gradient_pen.Dispose()
+        gradient_brush.Dispose()
     End Sub
 End Class

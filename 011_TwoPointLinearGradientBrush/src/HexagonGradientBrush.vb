@@ -31,5 +31,7 @@ Public Class HexagonGradientBrush
 
         e.Graphics.FillRectangle(lg, 0, 0, wid, hgt)
         e.Graphics.FillRectangle(tile, 0, 0, wid, hgt)
+        lg.Dispose()
+        tile.Dispose()
     End Sub
 End Class

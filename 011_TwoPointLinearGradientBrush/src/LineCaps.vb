@@ -41,5 +41,8 @@ Public Class LineCaps
             ' Translate down for the next line.
             e.Graphics.TranslateTransform(0, (2 * Font.Height))
         Next cap
+        thick_pen.Dispose()
+        definition_pen.Dispose()
+        solid_brush.Dispose()
     End Sub
 End Class

@@ -8,7 +8,7 @@ Public Class MonthCalendaDemo
         Dim conn As New SqlConnection
         Dim strCommand As String
 
-        conn.ConnectionString = " user id=sa;pwd=;data source=.;initial catalog=Northwind"
+        conn.ConnectionString = My.Settings.ConnectionString
 
         strCommand = "SELECT *  FROM Orders WHERE OrderDate>=@OrderDate"
         Dim da As New SqlDataAdapter(strCommand, conn)

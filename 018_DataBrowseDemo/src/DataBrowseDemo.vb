@@ -2,8 +2,8 @@ Imports System.Data.SqlClient
 Public Class DataBrowseDemo
 #Region "获取连接"
     Private Function GetDataTable(ByVal DataBaseName As String, ByVal SqlStr As String) As DataTable
-        Dim userName As String = "sa"
-        Dim pwd As String = ""
+        Dim userName As String = My.Settings.UserName
+        Dim pwd As String = My.Settings.Password
         Dim strConn As New SqlConnection()
         Dim builder As New SqlConnectionStringBuilder()
         builder.UserID = userName

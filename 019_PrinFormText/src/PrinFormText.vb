@@ -36,6 +36,8 @@ Public Class PrinFormText
 
         'Show the Print dialog if user selects OK then send it to Printer 
         If PrtSetupDB.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ' The printer chosen in the dialog is the one the document prints on.
+            PrtDocument.PrinterSettings = PrinterSettings
             ' Text is read from TextBox1 when printing runs, not when the button was clicked.
             PrtDocument.Print()
         End If

@@ -13,7 +13,7 @@ Public Class ImageListDemo
             For Each local In IO.Directory.GetFiles _
         (dirName, "*.*")
                 Dim i As Integer = local.LastIndexOf(IO.Path.DirectorySeparatorChar)
-                If local.IndexOf(".gif") > 0 Or local.IndexOf(".jpg") > 0 Then
+                If {".gif", ".jpg"}.Contains(IO.Path.GetExtension(local).ToLower()) Then
                     Dim newImage As System.Drawing.Image
                     newImage = System.Drawing.Image.FromFile(local)
                     ImageList1.Images.Add(newImage)

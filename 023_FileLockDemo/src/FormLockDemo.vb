@@ -8,10 +8,14 @@ Public Class FormLockDemo
         End If
         ' ReadWrite sharing lets other processes open the file as well; Lock is what bars them
         ' from bytes 0 to 4.
-        FileSt = New FileStream("C:\Sach.txt", FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
-        Dim reader As StreamReader
-        reader = New StreamReader(FileSt)
-        txtContent.Text = reader.ReadToEnd
+        Try
+            FileSt = New FileStream("C:\Sach.txt", FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
+            Dim reader As StreamReader
+            reader = New StreamReader(FileSt)
+            txtContent.Text = reader.ReadToEnd
+        Catch ex As Exception
+            txtStatus.AppendText(ex.Message & vbCrLf)
+        End Try
     End Sub
 
     Private Sub btnLock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLock.Click

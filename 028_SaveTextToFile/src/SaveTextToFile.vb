@@ -21,10 +21,9 @@ Public Class SaveTextToFile
                 Return
             End Try
             Try
-                For i As Integer = 0 To TextBox1.Text.Length - 1
-                    ' Asc gives an ANSI code; one outside 0 to 255 makes CByte throw, ending the
-                    ' loop early.
-                    sf.WriteByte(CByte(Asc(TextBox1.Text(i))))
+                ' The text's UTF-8 bytes, so that every letter is kept.
+                For Each b As Byte In System.Text.Encoding.UTF8.GetBytes(TextBox1.Text)
+                    sf.WriteByte(b)
                 Next
             Catch
                 MsgBox("Loi ghi file")

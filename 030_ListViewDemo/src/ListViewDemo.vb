@@ -3,7 +3,8 @@ Public Class ListViewDemo
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'Button1 : Xem File trong c:\windows hiện ra ở con ListView1, First step from MSDN
         Dim InfoDisk As New System.IO.DirectoryInfo("C:\Windows\")
-        ' Define columns
+        ' Define columns, in place of any from an earlier click
+        ListView1.Clear()
         ListView1.Columns.Add("Name", 120, HorizontalAlignment.Left)
         ListView1.Columns.Add("Size", 50, HorizontalAlignment.Right)
         ListView1.Columns.Add("Type", 120, HorizontalAlignment.Right)
@@ -68,18 +69,17 @@ Public Class ListViewDemo
             ' Create a ListViewItem object for the current file,
             ' with the file name as the text of the item.
             item = New ListViewItem(theFile.Name)
-            item.SubItems.Add(theFile.Name)
             item.SubItems.Add(theFile.Length.ToString())
             theAttributes = theFile.Attributes.ToString()
             item.SubItems.Add(theAttributes)
             ' Group FILES into three groups.
-            If theAttributes.StartsWith("Archive") Then
+            If theAttributes.Contains("Archive") Then
                 lvg1.Items.Add(item)
             End If
-            If theAttributes.StartsWith("Normal") Then
+            If theAttributes.Contains("Normal") Then
                 lvg3.Items.Add(item)
             End If
-            If theAttributes.StartsWith("System") Then
+            If theAttributes.Contains("System") Then
                 lvg2.Items.Add(item)
             End If
             ListView1.Items.Add(item)

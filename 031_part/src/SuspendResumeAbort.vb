@@ -29,6 +29,10 @@ Module SuspendResumeAbort
             If (B.IsAlive) Then
                 B.Abort()
             End If
+            ' A may not have suspended itself yet; it can be resumed only once it has.
+            Do Until A.ThreadState = ThreadState.Suspended
+                Thread.Sleep(1)
+            Loop
             For i As Integer = 0 To 100
                 ' A is resumed only once it reports Suspended; later iterations skip this.
                 If A.ThreadState = ThreadState.Suspended Then

@@ -1,9 +1,8 @@
 Public Class ClipboardDemo
 
     Private Sub btnSetText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetText.Click
-        ' Clipboard.SetText throws when the box is empty, so some text must be typed before
-        ' copying.
-        Clipboard.SetText(RichTextBox1.Text)
+        ' Clipboard.SetText throws on empty text, so an empty box copies nothing.
+        If RichTextBox1.Text <> "" Then Clipboard.SetText(RichTextBox1.Text)
     End Sub
 
     Private Sub btnGetText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetText.Click

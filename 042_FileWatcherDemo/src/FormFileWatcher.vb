@@ -6,6 +6,8 @@ Public Class FormFileWatcher
     Private Sub btnTracing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTracing.Click
         Watcher.Filter = "*.*"
         Watcher.IncludeSubdirectories = True
+        ' Changes are raised on the form's own thread, which owns the text box.
+        Watcher.SynchronizingObject = Me
         Watcher.EnableRaisingEvents = True
     End Sub
 

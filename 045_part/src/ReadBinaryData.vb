@@ -9,13 +9,14 @@ Module ReadBinaryData
             Dim Tuoi As Integer = bw.ReadInt32()
             Dim Luong As Double = bw.ReadDouble()
             Dim Ten As String = bw.ReadString()
-            bw.Close()
             Console.WriteLine("Age: {0}", Tuoi)
             Console.WriteLine("Salary: {0}", Luong)
             Console.WriteLine("Name: {0}", Ten)
         Catch ex As Exception
             Console.WriteLine("Loi doc du lieu")
             Console.WriteLine("Error {0}", ex.Message)
+        Finally
+            bw.Close()
         End Try
         ' Waits for Enter so output stays visible.
         Console.ReadLine()

@@ -5,9 +5,10 @@ Module ProducerConsumer
         Dim Value As Integer = 0
         Do
             ' Writes only while the slot is empty; otherwise this loop spins without pausing.
-            If BufferEmpty Then
-                BufferEmpty = False
+            ' The value is stored before the slot is marked full, and the flag is read fresh each pass.
+            If Threading.Volatile.Read(BufferEmpty) Then
                 Buffer = Value
+                Threading.Volatile.Write(BufferEmpty, False)
                 ' Next value alternates 0, 1, 0, 1.
                 If Value = 0 Then
                     Value = 1
@@ -23,9 +24,10 @@ Module ProducerConsumer
     Sub Consumer()
         While True
             ' Spins without pausing until the slot is marked full.
-            If BufferEmpty = False Then
-                BufferEmpty = True
+            ' The value is taken before the slot is marked empty again.
+            If Threading.Volatile.Read(BufferEmpty) = False Then
                 Dim ToPrint As Integer = Buffer
+                Threading.Volatile.Write(BufferEmpty, True)
                 Console.WriteLine("Consumer: " & ToPrint)
             End If
         End While
@@ -34,6 +36,9 @@ Module ProducerConsumer
         Dim ConsumerThread As Threading.Thread
         Dim ProducerThread As Threading.Thread = New Threading.Thread(AddressOf Producer)
         ConsumerThread = New Threading.Thread(AddressOf Consumer)
+        ' Background threads end with the program when Enter is pressed.
+        ProducerThread.IsBackground = True
+        ConsumerThread.IsBackground = True
         ProducerThread.Start()
         ConsumerThread.Start()
         Console.ReadLine()

@@ -2,12 +2,12 @@ Public Class ContextMenuStripDemo
     Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
         'テキストボックスのテキストをクリップボードから取得する
         If Clipboard.ContainsText(TextDataFormat.Rtf) Then
-            ' Setting Rtf replaces the whole document rather than inserting at the caret.
-            RichTextBox1.Rtf = Clipboard.GetText( _
+            ' Setting SelectedRtf inserts at the caret, in place of any selected text.
+            RichTextBox1.SelectedRtf = Clipboard.GetText( _
                 TextDataFormat.Rtf)
         Else
-            ' The plain-text fallback also replaces all existing text.
-            RichTextBox1.Text = Clipboard.GetText()
+            ' The plain-text fallback inserts the same way.
+            RichTextBox1.SelectedText = Clipboard.GetText()
         End If
     End Sub
 End Class

@@ -43,6 +43,22 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("sa")> _
+        Public ReadOnly Property UserName() As String
+            Get
+                Return CType(Me("UserName"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public ReadOnly Property Password() As String
+            Get
+                Return CType(Me("Password"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
