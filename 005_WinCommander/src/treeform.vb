@@ -2,7 +2,6 @@ Public Class TreeForm
     Public FormParent As MainForm
     Dim rootNode As TreeNode
     Public RootFolder As String
-    Dim ar As Object
 
 
     Private Sub tsRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsRefresh.Click
