@@ -158,14 +158,14 @@ Public Class MainForm
 
         ' Xử lý hiển thị Tập Tin
         ItemTable.Rows.Clear()
-        Dim fs2 As IO.FileInfo
+        Dim info As IO.FileInfo
         For Each file As String In files
-            fs2 = New IO.FileInfo(file)
-            Dim ext As String = fs2.Extension
+            info = New IO.FileInfo(file)
+            Dim ext As String = info.Extension
             ' Sizes are whole thousands of bytes by integer division: 2,500 bytes shows 2, and
             ' anything under 1,000 bytes shows 0.
-            Dim size As String = fs2.Length \ 1000
-            Dim time As String = fs2.CreationTime
+            Dim size As String = info.Length \ 1000
+            Dim time As String = info.CreationTime
 
             Dim row As DataRow = ItemTable.NewRow()
             ' Unlike folders, a file keeps its extension in the Name column and repeats it under
@@ -671,20 +671,20 @@ Public Class MainForm
         ' Lựa chọn những tập tin cần thiết
 
         Dim isDirectory As Boolean = False
-        Dim leftPath As String
-        Dim rightPath As String
+        Dim sourcePath As String
+        Dim destPath As String
 
-        ' LView is the opposite pane. The active pane is the source, and LView is the destination
-        ' for copy and move.
-        Dim LView As ListView = LeftView
-        If ActiveView Is LeftView Then LView = RightView
+        ' The active pane is the source, and OtherView, the opposite pane, is the destination for
+        ' copy and move.
+        Dim OtherView As ListView = LeftView
+        If ActiveView Is LeftView Then OtherView = RightView
 
-        leftPath = ActiveView.Tag
-        rightPath = LView.Tag
+        sourcePath = ActiveView.Tag
+        destPath = OtherView.Tag
         ' Both folders end in the platform's separator so names can be appended directly: "/data"
         ' becomes "/data/", while a root "/" is left as is.
-        If leftPath <> "" AndAlso Not leftPath.EndsWith(IO.Path.DirectorySeparatorChar) Then leftPath &= IO.Path.DirectorySeparatorChar
-        If rightPath <> "" AndAlso Not rightPath.EndsWith(IO.Path.DirectorySeparatorChar) Then rightPath &= IO.Path.DirectorySeparatorChar
+        If sourcePath <> "" AndAlso Not sourcePath.EndsWith(IO.Path.DirectorySeparatorChar) Then sourcePath &= IO.Path.DirectorySeparatorChar
+        If destPath <> "" AndAlso Not destPath.EndsWith(IO.Path.DirectorySeparatorChar) Then destPath &= IO.Path.DirectorySeparatorChar
 
         Dim file As String = ""
         Dim fullFile As String = ""
@@ -702,13 +702,13 @@ Public Class MainForm
                     Case Else
                         isDirectory = False
                         fullFile = item.Tag
-                        newFullFile = rightPath + IO.Path.GetFileName(fullFile)
+                        newFullFile = destPath + IO.Path.GetFileName(fullFile)
                 End Select
 
                 Select Case action
                     Case "Copy"
                         If isDirectory Then
-                            My.Computer.FileSystem.CopyDirectory(leftPath + file, rightPath + file)
+                            My.Computer.FileSystem.CopyDirectory(sourcePath + file, destPath + file)
                         Else
                             My.Computer.FileSystem.CopyFile(fullFile, newFullFile)
                         End If
@@ -716,20 +716,20 @@ Public Class MainForm
                     Case "Rename"
                         ' A bare name renames within the pane's folder, and a full path moves to that path.
                         If isDirectory Then
-                            Dim dest As String = InputBox("Enter new folder:", "Rename", rightPath + file)
+                            Dim dest As String = InputBox("Enter new folder:", "Rename", destPath + file)
                             If dest <> "" Then
-                                My.Computer.FileSystem.MoveDirectory(leftPath + file, IO.Path.Combine(leftPath, dest))
+                                My.Computer.FileSystem.MoveDirectory(sourcePath + file, IO.Path.Combine(sourcePath, dest))
                             End If
                         Else
                             Dim dest As String = InputBox("Enter new name:", "Rename", fullFile)
-                            If dest <> "" Then My.Computer.FileSystem.MoveFile(fullFile, IO.Path.Combine(leftPath, dest))
+                            If dest <> "" Then My.Computer.FileSystem.MoveFile(fullFile, IO.Path.Combine(sourcePath, dest))
                         End If
 
                     Case "Move"
                         If isDirectory Then
-                            Dim dest As String = InputBox("Move to:", "Move", rightPath + file)
+                            Dim dest As String = InputBox("Move to:", "Move", destPath + file)
                             If dest <> "" Then
-                                My.Computer.FileSystem.MoveDirectory(leftPath + file, dest)
+                                My.Computer.FileSystem.MoveDirectory(sourcePath + file, dest)
                             End If
                         Else
                             Dim dest As String = InputBox("Move to:", "Move", newFullFile)
@@ -738,10 +738,10 @@ Public Class MainForm
 
                     Case "Delete"
                         If isDirectory Then
-                            If MsgBox("Delete Folder " + leftPath + file + "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                            If MsgBox("Delete Folder " + sourcePath + file + "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                                 ' DeleteAllContents removes the folder together with everything
                                 ' beneath it.
-                                My.Computer.FileSystem.DeleteDirectory(leftPath + file, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                                My.Computer.FileSystem.DeleteDirectory(sourcePath + file, FileIO.DeleteDirectoryOption.DeleteAllContents)
                             End If
                         Else
                             If MsgBox("Delete File " + fullFile + "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -752,7 +752,7 @@ Public Class MainForm
                     Case "CreateFolder"
                         Dim folderName As String = InputBox("New Folder Name", "Create")
                         If folderName <> "" Then
-                            My.Computer.FileSystem.CreateDirectory(leftPath + folderName)
+                            My.Computer.FileSystem.CreateDirectory(sourcePath + folderName)
                         End If
                 End Select
 
@@ -762,7 +762,7 @@ Public Class MainForm
 
             ' Both panes are reloaded because either folder may have changed.
             LoadFolderAndFiles(ActiveView.Tag, ActiveView)
-            LoadFolderAndFiles(LView.Tag, LView)
+            LoadFolderAndFiles(OtherView.Tag, OtherView)
 
         Catch ex As Exception
             MsgBox(ex.Message)
