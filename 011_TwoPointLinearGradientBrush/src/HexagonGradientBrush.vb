@@ -27,7 +27,7 @@ Public Class HexagonGradientBrush
             hexagon_path(i).X += 75
             hexagon_path(i).Y += dx
         Next i
-        Dim tile As Object = New PathGradientBrush(hexagon_path, WrapMode.Tile)
+        Dim tile As New PathGradientBrush(hexagon_path, WrapMode.Tile)
 
         e.Graphics.FillRectangle(lg, 0, 0, wid, hgt)
         e.Graphics.FillRectangle(tile, 0, 0, wid, hgt)
