@@ -1,5 +1,4 @@
 Public Class ToolStripDemo
-    Inherits System.Windows.Forms.Form
     Private Sub ToolStripDemo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Construct a 3 control toolstrip
