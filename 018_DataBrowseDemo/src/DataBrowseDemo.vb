@@ -2,16 +2,14 @@ Imports System.Data.SqlClient
 Public Class DataBrowseDemo
 #Region "获取连接"
     Private Function GetDataTable(ByVal DataBaseName As String, ByVal SqlStr As String) As DataTable
-        Dim userName As String = My.Settings.UserName
-        Dim pwd As String = My.Settings.Password
-        Dim strConn As New SqlConnection()
+        Dim conn As New SqlConnection()
         Dim builder As New SqlConnectionStringBuilder()
-        builder.UserID = userName
-        builder.Password = pwd
+        builder.UserID = My.Settings.UserName
+        builder.Password = My.Settings.Password
         builder.DataSource = "."
         builder.InitialCatalog = DataBaseName
-        strConn.ConnectionString = builder.ConnectionString
-        Dim sqlda As New SqlDataAdapter(SqlStr, strConn)
+        conn.ConnectionString = builder.ConnectionString
+        Dim sqlda As New SqlDataAdapter(SqlStr, conn)
         Dim dt As New DataTable
         ' Fill opens the connection itself when it is closed and closes it again afterwards.
         sqlda.Fill(dt)
