@@ -9,16 +9,16 @@ Public Class ImageListDemo
             ' Images accumulate across clicks, so indexes continue from the current count and must
             ' stay in step with each Add.
             Dim nextIndex As Integer = ImageList1.Images.Count
-            Dim local As String
-            For Each local In IO.Directory.GetFiles _
+            Dim fileName As String
+            For Each fileName In IO.Directory.GetFiles _
         (dirName, "*.*")
-                Dim i As Integer = local.LastIndexOf(IO.Path.DirectorySeparatorChar)
-                If {".gif", ".jpg"}.Contains(IO.Path.GetExtension(local).ToLower()) Then
+                Dim i As Integer = fileName.LastIndexOf(IO.Path.DirectorySeparatorChar)
+                If {".gif", ".jpg"}.Contains(IO.Path.GetExtension(fileName).ToLower()) Then
                     Dim newImage As System.Drawing.Image
-                    newImage = System.Drawing.Image.FromFile(local)
+                    newImage = System.Drawing.Image.FromFile(fileName)
                     ImageList1.Images.Add(newImage)
                     Dim item As ListViewItem
-                    item = ListView1.Items.Add(local.Substring(i + 1))
+                    item = ListView1.Items.Add(fileName.Substring(i + 1))
                     item.ImageIndex = nextIndex
                     nextIndex += 1
                 End If
