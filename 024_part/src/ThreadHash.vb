@@ -6,11 +6,9 @@ Module ThreadHash
     Public C As Thread
 
     Sub DisplayHash()
-        Dim CurrentThread As Thread = Thread.CurrentThread
-        Dim j As Integer = CurrentThread.GetHashCode()
         ' Separate writes, so the three threads' output may interleave.
         Console.Write("Thread name: {0}", Thread.CurrentThread.Name)
-        Console.WriteLine(" Thread hash: {0}", j.ToString())
+        Console.WriteLine(" Thread hash: {0}", Thread.CurrentThread.GetHashCode())
 
     End Sub
 
