@@ -2,13 +2,13 @@ Imports System.IO
 Module ReadBinaryData
     Sub Main()
         Dim f As New FileStream("C:\File.dat", FileMode.Open)
-        Dim bw As New BinaryReader(f)
+        Dim reader As New BinaryReader(f)
         Try
             ' Read order must match write order: 4-byte Int32, 8-byte Double, then length-prefixed
             ' string.
-            Dim Tuoi As Integer = bw.ReadInt32()
-            Dim Luong As Double = bw.ReadDouble()
-            Dim Ten As String = bw.ReadString()
+            Dim Tuoi As Integer = reader.ReadInt32()
+            Dim Luong As Double = reader.ReadDouble()
+            Dim Ten As String = reader.ReadString()
             Console.WriteLine("Age: {0}", Tuoi)
             Console.WriteLine("Salary: {0}", Luong)
             Console.WriteLine("Name: {0}", Ten)
@@ -16,7 +16,7 @@ Module ReadBinaryData
             Console.WriteLine("Loi doc du lieu")
             Console.WriteLine("Error {0}", ex.Message)
         Finally
-            bw.Close()
+            reader.Close()
         End Try
         ' Waits for Enter so output stays visible.
         Console.ReadLine()
