@@ -100,7 +100,7 @@ Public Class ConsoleTests
         Dim closed = Path.Combine(folder, "C:\", "closed")
         Directory.CreateDirectory(closed)
         Process.Start("chmod", "000 """ & closed & """").WaitForExit()
-        Dim output = Start("016_part", folder, user:="nobody")
+        Dim output = Start("016_part", folder, unprivileged:=True)
         Assert.Contains(Path.Combine("C:\", "sub", "two.txt"), output)
         Assert.Contains("closed' is denied", output)
         Assert.DoesNotContain("Unhandled", output)

@@ -14,10 +14,10 @@ Public Module Programs
     ''' <summary>Feeds input, then waits; a program still running after that is killed.</summary>
     Public Function Start(ByVal part As String, ByVal folder As String, Optional ByVal args As String = "",
                           Optional ByVal input As String = vbLf, Optional ByVal seconds As Integer = 30, Optional ByRef id As Integer = 0,
-                          Optional ByVal user As String = Nothing) As String
+                          Optional ByVal unprivileged As Boolean = False) As String
         Dim info As New ProcessStartInfo("sh", """" & Path.Combine(Root, "start") & """ " & part & " " & args)
-        ' Runs as that user instead, where the tests run as root, who may read every folder.
-        If user IsNot Nothing AndAlso Environment.UserName = "root" Then info = New ProcessStartInfo("runuser", "-u " & user & " -- sh " & info.Arguments)
+        ' Where the tests run as root, who may read every folder, the start runs without that right.
+        If unprivileged AndAlso Environment.UserName = "root" Then info = New ProcessStartInfo("setpriv", "--inh-caps=-dac_override,-dac_read_search --bounding-set=-dac_override,-dac_read_search -- sh " & info.Arguments)
         info.WorkingDirectory = folder
         info.UseShellExecute = False
         info.RedirectStandardInput = True
