@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>The printing parts against CUPS and its PDF queue (stubs/printer sets them up).</summary>
 Public Class PrintingTests
     ''' <summary>cups-pdf writes into ~/PDF of the user's own home, as /etc/passwd gives it.</summary>
@@ -46,28 +44,34 @@ Public Class PrintingTests
                                      Return Regex.Matches(lpstat.StandardOutput.ReadToEnd(), "^PDF2-", RegexOptions.Multiline).Count
                                  End Using
                              End Function
+            ' A user may print again: each job lands on the queue chosen, and the preview still works.
             Dim before = jobsOnPdf2()
-            Dim text = NextPrintout(Sub() Answering(Sub() form.btnPrint.PerformClick(),
-                                                    Sub(dialog)
-                                                        AllControls(dialog).OfType(Of ComboBox)().Single(Function(c) c.Items.Contains("PDF2")).SelectedItem = "PDF2"
-                                                        Press(dialog, "OK")
-                                                    End Sub))
-            Assert.Contains("Dong thu nhat", text)
-            Assert.Contains("Dong thu hai", text)
-            WaitUntil(Function() jobsOnPdf2() > before)
-            Assert.Equal(before + 1, jobsOnPdf2())
+            For Each job In {1, 2}
+                Dim text = NextPrintout(Sub() Answering(Sub() form.btnPrint.PerformClick(),
+                                                        Sub(dialog)
+                                                            AllControls(dialog).OfType(Of ComboBox)().Single(Function(c) c.Items.Contains("PDF2")).SelectedItem = "PDF2"
+                                                            Press(dialog, "OK")
+                                                        End Sub))
+                Assert.Contains("Dong thu nhat", text)
+                Assert.Contains("Dong thu hai", text)
+            Next
+            WaitUntil(Function() jobsOnPdf2() >= before + 2)
+            Assert.Equal(before + 2, jobsOnPdf2())
 
-            Dim pages As Array = Nothing
+            Dim shown As Bitmap = Nothing
             Answering(Sub() form.btnPreview.PerformClick(),
                       Sub(dialog)
                           Dim preview = CType(dialog, PrintPreviewDialog).PrintPreviewControl
-                          preview.CreateControl()
-                          Application.DoEvents()
-                          pages = CType(preview.GetType().GetField("page_infos", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(preview), Array)
                           Assert.True(preview.Document.DefaultPageSettings.Landscape)
+                          shown = New Bitmap(preview.Width, preview.Height)
+                          preview.DrawToBitmap(shown, New Rectangle(Point.Empty, shown.Size))
                           dialog.Close()
                       End Sub)
-            Assert.Equal(1, pages.Length)
+            ' The page as the preview shows it: white paper on the background, the text's strokes on it.
+            Dim background = shown.GetPixel(0, 0).ToArgb()
+            Dim colours = (From x In Enumerable.Range(0, shown.Width) From y In Enumerable.Range(0, shown.Height) Select shown.GetPixel(x, y).ToArgb()).Distinct().ToList()
+            Assert.Contains(Color.White.ToArgb(), colours)
+            Assert.Contains(colours, Function(c) c <> background AndAlso c <> Color.White.ToArgb())
         End Using
     End Sub
 

@@ -36,8 +36,9 @@ Public Class PrinFormText
 
         'Show the Print dialog if user selects OK then send it to Printer 
         If PrtSetupDB.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ' The printer chosen in the dialog is the one the document prints on.
-            PrtDocument.PrinterSettings = PrinterSettings
+            ' The printer chosen in the dialog is the one the document prints on; the document keeps
+            ' settings of its own, for a dialog that edits them takes over the document's printing.
+            PrtDocument.PrinterSettings.PrinterName = PrinterSettings.PrinterName
             ' Text is read from TextBox1 when printing runs, not when the button was clicked.
             PrtDocument.Print()
         End If
